@@ -1,0 +1,242 @@
+''' <summary>
+''' Draws the report in setting.TextBox_osp as blue text, then a red and a green path laid on its
+''' character grid.
+''' </summary>
+Public Class Fspdraw
+
+  
+    Private Sub Button_draw_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_draw.Click
+        ' Fixed size: a report with more than 2000 CRs overflows this array.
+        Dim olines(2000) As String
+        Dim str As String
+        Dim eline As Integer
+        Dim temps As String = ""
+        Dim old_pfont As Font
+        Dim old_pbtmpg As Graphics
+        Dim old_pbmp As Bitmap
+        Dim tx_moon, tx_noon As Single
+        Dim tmp_widpx, tmp_higpx As Single
+        Dim old_pos As Integer
+        Dim old_poneos As Integer
+        Dim old_pmyrec As Integer
+        Dim old_pospen, old_posnpen As Pen
+        Dim old_pmpxlo, old_pmpxhi, old_pmpylo, old_pmpyhi, old_pctxlo, old_pctylo, old_poslo, old_pstxlo, old_pstylo, old_pxrate As Single
+        Dim maxchar As Integer
+
+        eline = 0
+
+        For loop1 As Integer = 0 To setting.TextBox_osp.TextLength - 1
+
+            str = setting.TextBox_osp.Text.Substring(loop1, 1)
+
+            ' Changing loop1 inside the For body skips the next character, taken to be the LF of a
+            ' CRLF pair.
+            If (Asc(str) = 13) Then
+                olines(eline) = temps
+                eline = eline + 1
+                temps = ""
+                loop1 = loop1 + 1
+
+            Else
+                temps = temps + str
+
+            End If
+
+        Next
+        ' eline is not increased here, so the text after the last CR is stored but not drawn.
+        olines(eline) = temps
+
+        old_poneos = CInt(Int(olines(2).Substring(1, 4)))
+        old_pos = CInt(Int(olines(2).Substring(7, 4)))
+        ' The rate scales every size. A rate of 0 gives a zero-width bitmap and a zero font size,
+        ' and both throw.
+        old_pxrate = CSng(TextBox_rate.Text)
+
+
+        ' Example: old_pos 10 at rate 1 gives 73 * 6.85 = 500.05, stored as 500 px. With eline 50
+        ' the height is 40 + 600 = 640.
+        maxchar = (35 + old_pos * 4 - 2) * 6.85 * old_pxrate
+        old_pmyrec = 40 + eline * 12 * old_pxrate
+
+        old_pbmp = New Bitmap(maxchar, old_pmyrec)
+        old_pbtmpg = Graphics.FromImage(old_pbmp)
+        old_pbtmpg.Clear(Color.White)
+        old_pospen = New Pen(Color.Red, 2)
+        old_pospen.DashStyle = Drawing2D.DashStyle.Solid
+
+        old_pmpxlo = 0
+        old_pmpylo = 30
+        ' Text starts 30 px down. This offset is not scaled, but the line pitch is.
+        old_pmpyhi = 12 * old_pxrate
+
+        old_pfont = New Font("細明體", 10 * old_pxrate, FontStyle.Regular)
+
+        For loop1 As Integer = 0 To eline - 1
+
+            old_pbtmpg.DrawString(olines(loop1), old_pfont, Brushes.Blue, old_pmpxlo, old_pmpylo + loop1 * old_pmpyhi)
+
+        Next
+
+
+        ' One character cell is 6.85 by 12 px at rate 1. Both paths use this grid.
+        old_pctxlo = 6.85 * old_pxrate
+        old_pctylo = 12 * old_pxrate
+
+
+        For loop1 As Integer = 0 To old_pos - 1
+
+            ' Red field i is at column 6 + 4i of the second-to-last stored line. Its value picks
+            ' text row 6 + value.
+            old_poslo = CSng(Int(olines(eline - 2).Substring(6 + loop1 * 4, 4)))
+
+            old_pstxlo = (10 + loop1 * 4 - 2) * old_pctxlo + old_pmpxlo
+            old_pstylo = (6 + old_poslo) * old_pctylo + old_pmpylo
+            ' Joins the previous segment's end to this start, so the path stays continuous.
+            If (loop1 <> 0) Then old_pbtmpg.DrawLine(old_pospen, tx_moon, tx_noon, old_pstxlo, old_pstylo)
+
+            ' Example: i 0, value 3, rate 1 gives a segment from x 54.8 to 82.2 at y 138.
+            tx_moon = (10 + loop1 * 4 + 2) * old_pctxlo + old_pmpxlo
+            tx_noon = (6 + old_poslo) * old_pctylo + old_pmpylo
+
+            old_pbtmpg.DrawLine(old_pospen, old_pstxlo, old_pstylo, tx_moon, tx_noon)
+
+
+        Next
+
+        old_posnpen = New Pen(Color.Green, 2)
+
+        For loop1 As Integer = 0 To old_poneos - 1
+
+            old_poslo = CSng(Int(olines(loop1 + 6).Substring(6 + old_pos * 4 + 2, 4)))
+
+            old_pstxlo = (10 + old_poslo * 4 - 2) * old_pctxlo + old_pmpxlo
+
+            old_pstylo = (6 + loop1) * old_pctylo + old_pmpylo
+            If (loop1 <> 0) Then old_pbtmpg.DrawLine(old_posnpen, tx_moon, tx_noon, old_pstxlo, old_pstylo)
+
+            tx_moon = (10 + old_poslo * 4 - 2) * old_pctxlo + old_pmpxlo
+            ' Example: value 2, row 0 gives x 109.6 and y 102 to 114.
+            tx_noon = (6 + loop1 + 1) * old_pctylo + old_pmpylo
+            old_pbtmpg.DrawLine(old_posnpen, old_pstxlo, old_pstylo, tx_moon, tx_noon)
+
+        Next
+
+        ' The white background stays transparent only in formats that keep alpha.
+        old_pbmp.MakeTransparent(Color.White)
+
+        ' No ImageFormat is passed, so the file extension does not choose the encoder.
+        old_pbmp.Save(TextBox_pic.Text)
+
+        old_pbmp.Dispose()
+
+    End Sub
+
+    Private Sub Fspdraw_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' The default path is sp.jpg beside the file named in setting.TextBox_data.
+        TextBox_pic.Text = My.Computer.FileSystem.GetParentPath(wintest.setting.TextBox_data.Text) + "\" + "sp.jpg"
+    End Sub
+
+    ''' <summary>
+    ''' Repeats the same parsing and layout on the form on every repaint, so a bad report or rate
+    ''' throws here too.
+    ''' </summary>
+    Private Sub Fspdraw_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+        Dim olines(2000) As String
+        Dim str As String
+        Dim eline As Integer
+        Dim temps As String = ""
+        Dim oldtext As String
+        Dim wolrec, oldpos As Integer
+        Dim txx_noon As Single
+        Dim old_pfont As Font
+        Dim old_ptmpg As Graphics
+        Dim tx_moon, tx_noon As Single
+        Dim tmp_widpx, tmp_higpx As Single
+        Dim old_pos As Integer
+        Dim old_poneos As Integer
+        Dim old_pmyrec As Integer
+        Dim old_pospen, old_posnpen As Pen
+        Dim old_pmpxlo, old_pmpxhi, old_pmpylo, old_pmpyhi, old_pctxlo, old_pctylo, old_poslo, old_pstxlo, old_pstylo, old_pxrate As Single
+        Dim maxchar As Integer
+
+        eline = 0
+
+
+        For loop1 As Integer = 0 To setting.TextBox_osp.TextLength - 1
+
+            str = setting.TextBox_osp.Text.Substring(loop1, 1)
+            If (Asc(str) = 13) Then
+                olines(eline) = temps
+                eline = eline + 1
+                temps = ""
+                loop1 = loop1 + 1
+
+            Else
+                temps = temps + str
+
+            End If
+
+        Next
+        olines(eline) = temps
+
+        old_ptmpg = Me.CreateGraphics()
+        old_ptmpg.Clear(Color.White)
+        old_pospen = New Pen(Color.Red, 2)
+        old_pospen.DashStyle = Drawing2D.DashStyle.Solid
+
+        old_pxrate = CSng(TextBox_rate.Text)
+        old_pmpxlo = 0
+        old_pmpylo = 30
+        old_pmpyhi = 12 * old_pxrate
+
+        old_pfont = New Font("細明體", 10 * old_pxrate, FontStyle.Regular)
+
+        For loop1 As Integer = 0 To eline - 1
+
+            old_ptmpg.DrawString(olines(loop1), old_pfont, Brushes.Blue, old_pmpxlo, old_pmpylo + loop1 * old_pmpyhi)
+
+        Next
+
+
+        old_poneos = CInt(Int(olines(2).Substring(1, 4)))
+        old_pos = CInt(Int(olines(2).Substring(7, 4)))
+        old_pctxlo = 6.85 * old_pxrate
+        old_pctylo = 12 * old_pxrate
+
+
+
+        For loop1 As Integer = 0 To old_pos - 1
+
+            old_poslo = CSng(Int(olines(eline - 2).Substring(6 + loop1 * 4, 4)))
+
+            old_pstxlo = (10 + loop1 * 4 - 2) * old_pctxlo + old_pmpxlo
+            old_pstylo = (6 + old_poslo) * old_pctylo + old_pmpylo
+            If (loop1 <> 0) Then old_ptmpg.DrawLine(old_pospen, tx_moon, tx_noon, old_pstxlo, old_pstylo)
+
+            tx_moon = (10 + loop1 * 4 + 2) * old_pctxlo + old_pmpxlo
+            tx_noon = (6 + old_poslo) * old_pctylo + old_pmpylo
+
+            old_ptmpg.DrawLine(old_pospen, old_pstxlo, old_pstylo, tx_moon, tx_noon)
+
+
+        Next
+
+        old_posnpen = New Pen(Color.Green, 2)
+        For loop1 As Integer = 0 To old_poneos - 1
+
+            old_poslo = CSng(Int(olines(loop1 + 6).Substring(6 + old_pos * 4 + 2, 4)))
+
+            old_pstxlo = (10 + old_poslo * 4 - 2) * old_pctxlo + old_pmpxlo
+
+            old_pstylo = (6 + loop1) * old_pctylo + old_pmpylo
+            If (loop1 <> 0) Then old_ptmpg.DrawLine(old_posnpen, tx_moon, tx_noon, old_pstxlo, old_pstylo)
+
+            tx_moon = (10 + old_poslo * 4 - 2) * old_pctxlo + old_pmpxlo
+            tx_noon = (6 + loop1 + 1) * old_pctylo + old_pmpylo
+            old_ptmpg.DrawLine(old_posnpen, old_pstxlo, old_pstylo, tx_moon, tx_noon)
+
+        Next
+
+
+    End Sub
+End Class
