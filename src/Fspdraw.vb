@@ -133,7 +133,7 @@ Public Class Fspdraw
 
     Private Sub Fspdraw_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The default path is sp.jpg beside the file named in setting.TextBox_data.
-        TextBox_pic.Text = My.Computer.FileSystem.GetParentPath(wintest.setting.TextBox_data.Text) + "\" + "sp.jpg"
+        TextBox_pic.Text = My.Computer.FileSystem.CombinePath(My.Computer.FileSystem.GetParentPath(wintest.setting.TextBox_data.Text), "sp.jpg")
     End Sub
 
     ''' <summary>
