@@ -6,8 +6,9 @@ Public Class Fspdraw
 
   
     Private Sub Button_draw_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_draw.Click
-        ' Fixed size: a report with more than 2000 CRs overflows this array.
-        Dim olines(2000) As String
+        ' A report has at most one line per character.
+        Dim olines(setting.TextBox_osp.TextLength) As String
+        Dim osp As String = setting.TextBox_osp.Text
         Dim str As String
         Dim eline As Integer
         Dim temps As String = ""
@@ -27,7 +28,7 @@ Public Class Fspdraw
 
         For loop1 As Integer = 0 To setting.TextBox_osp.TextLength - 1
 
-            str = setting.TextBox_osp.Text.Substring(loop1, 1)
+            str = osp.Substring(loop1, 1)
 
             ' Changing loop1 inside the For body skips the next character, taken to be the LF of a
             ' CRLF pair.
@@ -48,8 +49,11 @@ Public Class Fspdraw
 
         old_poneos = CInt(Int(olines(2).Substring(1, 4)))
         old_pos = CInt(Int(olines(2).Substring(7, 4)))
-        ' The rate scales every size. A rate of 0 gives a zero-width bitmap and a zero font size,
-        ' and both throw.
+        ' The rate scales every size, so it must be a number above 0.
+        If Not IsNumeric(TextBox_rate.Text) OrElse CSng(TextBox_rate.Text) <= 0 Then
+            MsgBox("繪製倍率須為大於 0 的數字", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
         old_pxrate = CSng(TextBox_rate.Text)
 
 
@@ -121,6 +125,11 @@ Public Class Fspdraw
 
         Next
 
+        old_pbtmpg.Dispose()
+        old_pospen.Dispose()
+        old_posnpen.Dispose()
+        old_pfont.Dispose()
+
         ' The white background stays transparent only in formats that keep alpha.
         old_pbmp.MakeTransparent(Color.White)
 
@@ -132,16 +141,17 @@ Public Class Fspdraw
     End Sub
 
     Private Sub Fspdraw_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' The default path is sp.jpg beside the file named in setting.TextBox_data.
-        TextBox_pic.Text = My.Computer.FileSystem.CombinePath(My.Computer.FileSystem.GetParentPath(wintest.setting.TextBox_data.Text), "sp.jpg")
+        ' The default path is sp.png beside the file named in setting.TextBox_data.
+        TextBox_pic.Text = My.Computer.FileSystem.CombinePath(My.Computer.FileSystem.GetParentPath(wintest.setting.TextBox_data.Text), "sp.png")
     End Sub
 
     ''' <summary>
-    ''' Repeats the same parsing and layout on the form on every repaint, so a bad report or rate
-    ''' throws here too.
+    ''' Repeats the same parsing and layout on the form on every repaint, so a bad report throws
+    ''' here too; a bad rate leaves the form blank.
     ''' </summary>
     Private Sub Fspdraw_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
-        Dim olines(2000) As String
+        Dim olines(setting.TextBox_osp.TextLength) As String
+        Dim osp As String = setting.TextBox_osp.Text
         Dim str As String
         Dim eline As Integer
         Dim temps As String = ""
@@ -164,7 +174,7 @@ Public Class Fspdraw
 
         For loop1 As Integer = 0 To setting.TextBox_osp.TextLength - 1
 
-            str = setting.TextBox_osp.Text.Substring(loop1, 1)
+            str = osp.Substring(loop1, 1)
             If (Asc(str) = 13) Then
                 olines(eline) = temps
                 eline = eline + 1
@@ -179,7 +189,8 @@ Public Class Fspdraw
         Next
         olines(eline) = temps
 
-        old_ptmpg = Me.CreateGraphics()
+        If Not IsNumeric(TextBox_rate.Text) OrElse CSng(TextBox_rate.Text) <= 0 Then Exit Sub
+        old_ptmpg = e.Graphics
         old_ptmpg.Clear(Color.White)
         old_pospen = New Pen(Color.Red, 2)
         old_pospen.DashStyle = Drawing2D.DashStyle.Solid
@@ -236,7 +247,9 @@ Public Class Fspdraw
             old_ptmpg.DrawLine(old_posnpen, old_pstxlo, old_pstylo, tx_moon, tx_noon)
 
         Next
-
+        old_pospen.Dispose()
+        old_posnpen.Dispose()
+        old_pfont.Dispose()
 
     End Sub
 End Class

@@ -28,10 +28,15 @@ Public Class view
         Else
             e.HasMorePages = False
         End If
+        font.Dispose()
+        format.Dispose()
+    End Sub
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        ' PrintPage consumes doc page by page, so each job, the preview window's own print too,
+        ' starts from a fresh copy of the text.
+        doc = TextBox_data.Text
     End Sub
     Private Sub Button_pre_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_pre.Click
-        ' PrintPage consumes doc page by page, so each job must start from a fresh copy of the
-        ' text.
         doc = TextBox_data.Text
         PrintPreviewDialog1.Document = PrintDocument1
         PrintPreviewDialog1.ShowDialog()
@@ -39,6 +44,9 @@ Public Class view
 
     Private Sub Button_prn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_prn.Click
         doc = TextBox_data.Text
+        ' Mono's preview leaves its own controller on the document, so a print after a preview
+        ' would go to the preview again.
+        PrintDocument1.PrintController = New PrintControllerWithStatusDialog(New StandardPrintController())
         PrintDialog1.Document = PrintDocument1
         If (PrintDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
             PrintDocument1.Print()

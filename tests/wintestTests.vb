@@ -20,19 +20,55 @@ Public Class wintestTests
         Return Forms.setting.Analyse()
     End Function
 
-    Private Function Pages(ByVal text As String) As Integer
+    ''' <summary>
+    ''' Loads the text as 開啟輸出檔 and 預覽列印 do, runs the given number of print jobs, as the preview
+    ''' window's own print button adds one, and counts the last job's pages.
+    ''' </summary>
+    Private Function Pages(ByVal text As String, Optional ByVal jobs As Integer = 1) As Integer
         Dim f As wintest.view = Forms.view
+        f.TextBox_data.Text = text
         GetType(wintest.view).GetField("doc", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, text)
-        Dim controller As New PreviewPrintController()
-        f.PrintDocument1.PrintController = controller
-        f.PrintDocument1.Print()
+        Dim controller As PreviewPrintController = Nothing
+        For job As Integer = 1 To jobs
+            controller = New PreviewPrintController()
+            f.PrintDocument1.PrintController = controller
+            f.PrintDocument1.Print()
+        Next
         Return controller.GetPreviewPageInfo().Length
+    End Function
+
+    ''' <summary>Clicks the button, answers OK to each dialog that it opens and counts them.</summary>
+    Private Function DialogsOnClick(ByVal button As Windows.Forms.Button) As Integer
+        Dim count As Integer = 0
+        Using timer As New Windows.Forms.Timer()
+            timer.Interval = 100
+            AddHandler timer.Tick, Sub()
+                                       For Each open As Windows.Forms.Form In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().ToList()
+                                           If open.Visible AndAlso open.GetType().Assembly IsNot GetType(wintest.main).Assembly Then
+                                               count += 1
+                                               open.DialogResult = Windows.Forms.DialogResult.OK
+                                           End If
+                                       Next
+                                   End Sub
+            timer.Start()
+            button.PerformClick()
+        End Using
+        Return count
     End Function
 
     <Fact>
     Public Sub PrintPageSplitsLongTextAndPrintsEmptyTextAsOneBlankPage()
-        Assert.InRange(Pages(String.Join(vbCrLf, Enumerable.Repeat("第一行 line of the report", 200))), 2, 20)
+        Dim text As String = String.Join(vbCrLf, Enumerable.Repeat("第一行 line of the report", 200))
+        Dim count As Integer = Pages(text)
+        Assert.InRange(count, 2, 20)
+        Assert.Equal(count, Pages(text, 2))
         Assert.Equal(1, Pages(""))
+        ' Mono's preview leaves a preview controller on the document; 列印 must still print.
+        Dim preview As New PreviewPrintController()
+        Forms.view.PrintDocument1.PrintController = preview
+        Forms.view.Show()
+        Assert.Equal(1, DialogsOnClick(Forms.view.Button_prn))
+        Assert.Empty(preview.GetPreviewPageInfo())
     End Sub
 
     <Fact>
@@ -97,11 +133,18 @@ Public Class wintestTests
         f.Show()
         f.TextBox_rate.Text = "2"
         f.Button_draw.PerformClick()
-        f.Close()
         ' (35 + 5 items * 4 - 2) * 6.85 * 2 = 726.1 wide; 40 + 14 lines * 12 * 2 = 376 high.
-        Using picture As New Drawing.Bitmap(Path.Combine(folder, "sp.jpg"))
+        Using picture As New Drawing.Bitmap(Path.Combine(folder, "sp.png"))
             Assert.Equal(New Drawing.Size(726, 376), picture.Size)
         End Using
+        File.Delete(Path.Combine(folder, "sp.png"))
+        For Each rate As String In {"0", "x"}
+            f.TextBox_rate.Text = rate
+            Assert.Equal(1, DialogsOnClick(f.Button_draw))
+            f.Refresh()
+        Next
+        f.Close()
+        Assert.False(File.Exists(Path.Combine(folder, "sp.png")))
     End Sub
 
     <Fact>
