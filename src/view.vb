@@ -37,13 +37,11 @@ Public Class view
         doc = TextBox_data.Text
     End Sub
     Private Sub Button_pre_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_pre.Click
-        doc = TextBox_data.Text
         PrintPreviewDialog1.Document = PrintDocument1
         PrintPreviewDialog1.ShowDialog()
     End Sub
 
     Private Sub Button_prn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_prn.Click
-        doc = TextBox_data.Text
         ' Mono's preview leaves its own controller on the document, so a print after a preview
         ' would go to the preview again.
         PrintDocument1.PrintController = New PrintControllerWithStatusDialog(New StandardPrintController())

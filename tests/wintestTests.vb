@@ -1,5 +1,4 @@
 Imports System.Drawing.Printing
-Imports System.Reflection
 Imports wintest.My
 
 ''' <summary>
@@ -21,13 +20,12 @@ Public Class wintestTests
     End Function
 
     ''' <summary>
-    ''' Loads the text as 開啟輸出檔 and 預覽列印 do, runs the given number of print jobs, as the preview
+    ''' Loads the text as 開啟輸出檔 does, runs the given number of print jobs, as the preview
     ''' window's own print button adds one, and counts the last job's pages.
     ''' </summary>
     Private Function Pages(ByVal text As String, Optional ByVal jobs As Integer = 1) As Integer
         Dim f As wintest.view = Forms.view
         f.TextBox_data.Text = text
-        GetType(wintest.view).GetField("doc", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, text)
         Dim controller As PreviewPrintController = Nothing
         For job As Integer = 1 To jobs
             controller = New PreviewPrintController()
