@@ -16,12 +16,11 @@ Public Class Fspdraw
         Dim old_pbtmpg As Graphics
         Dim old_pbmp As Bitmap
         Dim tx_moon, tx_noon As Single
-        Dim tmp_widpx, tmp_higpx As Single
         Dim old_pos As Integer
         Dim old_poneos As Integer
         Dim old_pmyrec As Integer
         Dim old_pospen, old_posnpen As Pen
-        Dim old_pmpxlo, old_pmpxhi, old_pmpylo, old_pmpyhi, old_pctxlo, old_pctylo, old_poslo, old_pstxlo, old_pstylo, old_pxrate As Single
+        Dim old_pmpxlo, old_pmpylo, old_pmpyhi, old_pctxlo, old_pctylo, old_poslo, old_pstxlo, old_pstylo, old_pxrate As Single
         Dim maxchar As Integer
 
         eline = 0
@@ -155,19 +154,13 @@ Public Class Fspdraw
         Dim str As String
         Dim eline As Integer
         Dim temps As String = ""
-        Dim oldtext As String
-        Dim wolrec, oldpos As Integer
-        Dim txx_noon As Single
         Dim old_pfont As Font
         Dim old_ptmpg As Graphics
         Dim tx_moon, tx_noon As Single
-        Dim tmp_widpx, tmp_higpx As Single
         Dim old_pos As Integer
         Dim old_poneos As Integer
-        Dim old_pmyrec As Integer
         Dim old_pospen, old_posnpen As Pen
-        Dim old_pmpxlo, old_pmpxhi, old_pmpylo, old_pmpyhi, old_pctxlo, old_pctylo, old_poslo, old_pstxlo, old_pstylo, old_pxrate As Single
-        Dim maxchar As Integer
+        Dim old_pmpxlo, old_pmpylo, old_pmpyhi, old_pctxlo, old_pctylo, old_poslo, old_pstxlo, old_pstylo, old_pxrate As Single
 
         eline = 0
 
