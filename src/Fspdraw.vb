@@ -15,13 +15,13 @@ Public Class Fspdraw
         Dim old_pfont As Font
         Dim old_pbtmpg As Graphics
         Dim old_pbmp As Bitmap
-        Dim tx_moon, tx_noon As Single
-        Dim old_pos As Integer
-        Dim old_poneos As Integer
-        Dim old_pmyrec As Integer
+        Dim old_pendxlo, old_pendylo As Single
+        Dim old_pitems As Integer
+        Dim old_pstudents As Integer
+        Dim old_pheight As Integer
         Dim old_pospen, old_posnpen As Pen
         Dim old_pmpxlo, old_pmpylo, old_pmpyhi, old_pctxlo, old_pctylo, old_poslo, old_pstxlo, old_pstylo, old_pxrate As Single
-        Dim maxchar As Integer
+        Dim old_pwidth As Integer
 
         eline = 0
 
@@ -46,8 +46,8 @@ Public Class Fspdraw
         ' eline is not increased here, so the text after the last CR is stored but not drawn.
         olines(eline) = temps
 
-        old_poneos = CInt(Int(olines(2).Substring(1, 4)))
-        old_pos = CInt(Int(olines(2).Substring(7, 4)))
+        old_pstudents = CInt(Int(olines(2).Substring(1, 4)))
+        old_pitems = CInt(Int(olines(2).Substring(7, 4)))
         ' The rate scales every size, so it must be a number above 0.
         If Not IsNumeric(TextBox_rate.Text) OrElse CSng(TextBox_rate.Text) <= 0 Then
             MsgBox("繪製倍率須為大於 0 的數字", MsgBoxStyle.Exclamation)
@@ -56,12 +56,12 @@ Public Class Fspdraw
         old_pxrate = CSng(TextBox_rate.Text)
 
 
-        ' Example: old_pos 10 at rate 1 gives 73 * 6.85 = 500.05, stored as 500 px. With eline 50
+        ' Example: old_pitems 10 at rate 1 gives 73 * 6.85 = 500.05, stored as 500 px. With eline 50
         ' the height is 40 + 600 = 640.
-        maxchar = (35 + old_pos * 4 - 2) * 6.85 * old_pxrate
-        old_pmyrec = 40 + eline * 12 * old_pxrate
+        old_pwidth = (35 + old_pitems * 4 - 2) * 6.85 * old_pxrate
+        old_pheight = 40 + eline * 12 * old_pxrate
 
-        old_pbmp = New Bitmap(maxchar, old_pmyrec)
+        old_pbmp = New Bitmap(old_pwidth, old_pheight)
         old_pbtmpg = Graphics.FromImage(old_pbmp)
         old_pbtmpg.Clear(Color.White)
         old_pospen = New Pen(Color.Red, 2)
@@ -86,7 +86,7 @@ Public Class Fspdraw
         old_pctylo = 12 * old_pxrate
 
 
-        For loop1 As Integer = 0 To old_pos - 1
+        For loop1 As Integer = 0 To old_pitems - 1
 
             ' Red field i is at column 6 + 4i of the second-to-last stored line. Its value picks
             ' text row 6 + value.
@@ -95,32 +95,32 @@ Public Class Fspdraw
             old_pstxlo = (10 + loop1 * 4 - 2) * old_pctxlo + old_pmpxlo
             old_pstylo = (6 + old_poslo) * old_pctylo + old_pmpylo
             ' Joins the previous segment's end to this start, so the path stays continuous.
-            If (loop1 <> 0) Then old_pbtmpg.DrawLine(old_pospen, tx_moon, tx_noon, old_pstxlo, old_pstylo)
+            If (loop1 <> 0) Then old_pbtmpg.DrawLine(old_pospen, old_pendxlo, old_pendylo, old_pstxlo, old_pstylo)
 
             ' Example: i 0, value 3, rate 1 gives a segment from x 54.8 to 82.2 at y 138.
-            tx_moon = (10 + loop1 * 4 + 2) * old_pctxlo + old_pmpxlo
-            tx_noon = (6 + old_poslo) * old_pctylo + old_pmpylo
+            old_pendxlo = (10 + loop1 * 4 + 2) * old_pctxlo + old_pmpxlo
+            old_pendylo = (6 + old_poslo) * old_pctylo + old_pmpylo
 
-            old_pbtmpg.DrawLine(old_pospen, old_pstxlo, old_pstylo, tx_moon, tx_noon)
+            old_pbtmpg.DrawLine(old_pospen, old_pstxlo, old_pstylo, old_pendxlo, old_pendylo)
 
 
         Next
 
         old_posnpen = New Pen(Color.Green, 2)
 
-        For loop1 As Integer = 0 To old_poneos - 1
+        For loop1 As Integer = 0 To old_pstudents - 1
 
-            old_poslo = CSng(Int(olines(loop1 + 6).Substring(6 + old_pos * 4 + 2, 4)))
+            old_poslo = CSng(Int(olines(loop1 + 6).Substring(6 + old_pitems * 4 + 2, 4)))
 
             old_pstxlo = (10 + old_poslo * 4 - 2) * old_pctxlo + old_pmpxlo
 
             old_pstylo = (6 + loop1) * old_pctylo + old_pmpylo
-            If (loop1 <> 0) Then old_pbtmpg.DrawLine(old_posnpen, tx_moon, tx_noon, old_pstxlo, old_pstylo)
+            If (loop1 <> 0) Then old_pbtmpg.DrawLine(old_posnpen, old_pendxlo, old_pendylo, old_pstxlo, old_pstylo)
 
-            tx_moon = (10 + old_poslo * 4 - 2) * old_pctxlo + old_pmpxlo
+            old_pendxlo = (10 + old_poslo * 4 - 2) * old_pctxlo + old_pmpxlo
             ' Example: value 2, row 0 gives x 109.6 and y 102 to 114.
-            tx_noon = (6 + loop1 + 1) * old_pctylo + old_pmpylo
-            old_pbtmpg.DrawLine(old_posnpen, old_pstxlo, old_pstylo, tx_moon, tx_noon)
+            old_pendylo = (6 + loop1 + 1) * old_pctylo + old_pmpylo
+            old_pbtmpg.DrawLine(old_posnpen, old_pstxlo, old_pstylo, old_pendxlo, old_pendylo)
 
         Next
 
@@ -156,9 +156,9 @@ Public Class Fspdraw
         Dim temps As String = ""
         Dim old_pfont As Font
         Dim old_ptmpg As Graphics
-        Dim tx_moon, tx_noon As Single
-        Dim old_pos As Integer
-        Dim old_poneos As Integer
+        Dim old_pendxlo, old_pendylo As Single
+        Dim old_pitems As Integer
+        Dim old_pstudents As Integer
         Dim old_pospen, old_posnpen As Pen
         Dim old_pmpxlo, old_pmpylo, old_pmpyhi, old_pctxlo, old_pctylo, old_poslo, old_pstxlo, old_pstylo, old_pxrate As Single
 
@@ -202,42 +202,42 @@ Public Class Fspdraw
         Next
 
 
-        old_poneos = CInt(Int(olines(2).Substring(1, 4)))
-        old_pos = CInt(Int(olines(2).Substring(7, 4)))
+        old_pstudents = CInt(Int(olines(2).Substring(1, 4)))
+        old_pitems = CInt(Int(olines(2).Substring(7, 4)))
         old_pctxlo = 6.85 * old_pxrate
         old_pctylo = 12 * old_pxrate
 
 
 
-        For loop1 As Integer = 0 To old_pos - 1
+        For loop1 As Integer = 0 To old_pitems - 1
 
             old_poslo = CSng(Int(olines(eline - 2).Substring(6 + loop1 * 4, 4)))
 
             old_pstxlo = (10 + loop1 * 4 - 2) * old_pctxlo + old_pmpxlo
             old_pstylo = (6 + old_poslo) * old_pctylo + old_pmpylo
-            If (loop1 <> 0) Then old_ptmpg.DrawLine(old_pospen, tx_moon, tx_noon, old_pstxlo, old_pstylo)
+            If (loop1 <> 0) Then old_ptmpg.DrawLine(old_pospen, old_pendxlo, old_pendylo, old_pstxlo, old_pstylo)
 
-            tx_moon = (10 + loop1 * 4 + 2) * old_pctxlo + old_pmpxlo
-            tx_noon = (6 + old_poslo) * old_pctylo + old_pmpylo
+            old_pendxlo = (10 + loop1 * 4 + 2) * old_pctxlo + old_pmpxlo
+            old_pendylo = (6 + old_poslo) * old_pctylo + old_pmpylo
 
-            old_ptmpg.DrawLine(old_pospen, old_pstxlo, old_pstylo, tx_moon, tx_noon)
+            old_ptmpg.DrawLine(old_pospen, old_pstxlo, old_pstylo, old_pendxlo, old_pendylo)
 
 
         Next
 
         old_posnpen = New Pen(Color.Green, 2)
-        For loop1 As Integer = 0 To old_poneos - 1
+        For loop1 As Integer = 0 To old_pstudents - 1
 
-            old_poslo = CSng(Int(olines(loop1 + 6).Substring(6 + old_pos * 4 + 2, 4)))
+            old_poslo = CSng(Int(olines(loop1 + 6).Substring(6 + old_pitems * 4 + 2, 4)))
 
             old_pstxlo = (10 + old_poslo * 4 - 2) * old_pctxlo + old_pmpxlo
 
             old_pstylo = (6 + loop1) * old_pctylo + old_pmpylo
-            If (loop1 <> 0) Then old_ptmpg.DrawLine(old_posnpen, tx_moon, tx_noon, old_pstxlo, old_pstylo)
+            If (loop1 <> 0) Then old_ptmpg.DrawLine(old_posnpen, old_pendxlo, old_pendylo, old_pstxlo, old_pstylo)
 
-            tx_moon = (10 + old_poslo * 4 - 2) * old_pctxlo + old_pmpxlo
-            tx_noon = (6 + loop1 + 1) * old_pctylo + old_pmpylo
-            old_ptmpg.DrawLine(old_posnpen, old_pstxlo, old_pstylo, tx_moon, tx_noon)
+            old_pendxlo = (10 + old_poslo * 4 - 2) * old_pctxlo + old_pmpxlo
+            old_pendylo = (6 + loop1 + 1) * old_pctylo + old_pmpylo
+            old_ptmpg.DrawLine(old_posnpen, old_pstxlo, old_pstylo, old_pendxlo, old_pendylo)
 
         Next
         old_pospen.Dispose()
