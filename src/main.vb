@@ -13,10 +13,7 @@ Public Class main
         Me.Close()
     End Sub
 
-    ''' <summary>
-    ''' Wired to the 列印輸出 item; 檢視輸出 only holds a submenu and has no click handler of its own.
-    ''' </summary>
-    Private Sub 檢視輸出ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 列印輸出Menu.Click
+    Private Sub 列印輸出ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 列印輸出Menu.Click
         view.ShowDialog()
 
     End Sub
