@@ -5,8 +5,7 @@ Public Class view
     Private Sub Button_file_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_file.Click
         OpenFileDialog_data.Filter = "文字檔案(*.txt)|*.txt"
         If OpenFileDialog_data.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Dim Filename = OpenFileDialog_data.FileName
-            TextBox_data.Text = My.Computer.FileSystem.ReadAllText(Filename, System.Text.Encoding.Default)
+            TextBox_data.Text = My.Computer.FileSystem.ReadAllText(OpenFileDialog_data.FileName, System.Text.Encoding.Default)
         End If
     End Sub
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
